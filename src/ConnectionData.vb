@@ -1,0 +1,6 @@
+Public Class ConnectionData
+    ''' <summary>
+    ''' Shared so every form opens its connections with these settings.
+    ''' </summary>
+    Public Shared connsettings As String = "Server=203.0.113.10;Port=3306;User ID=YOUR_DB_USER;Password=YOUR_DB_PASSWORD;Database=incometracker_db"
+End Class
