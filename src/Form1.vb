@@ -48,6 +48,7 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Control.CheckForIllegalCrossThreadCalls = False
         checkandcreatetable()
+        findcurrency()
         populatelistview()
     End Sub
 
