@@ -22,7 +22,9 @@ Module UpdateServer
 
     Sub Answer(ByVal stream As NetworkStream, ByVal root As String)
         Dim reader As New StreamReader(stream, Encoding.ASCII)
-        Dim request As String() = reader.ReadLine().Split(" "c)
+        Dim line As String = reader.ReadLine()
+        If line Is Nothing Then Return ' connected and left without asking
+        Dim request As String() = line.Split(" "c)
         Do While reader.ReadLine() <> ""
         Loop
         Dim target As New Uri(New Uri("http://localhost/"), request(1))
