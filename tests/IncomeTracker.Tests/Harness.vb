@@ -63,7 +63,7 @@ End Module
 
 ''' <summary>Answers the message boxes the program shows while it lives, as ../shared/notes.md
 ''' says: a timer ticking inside the modal loop clicks the given buttons in turn, then the first
-''' button of each box, and keeps each box's text.</summary>
+''' button of each box that has no such button, and keeps each box's text.</summary>
 Friend Class MessageBoxes
     Implements IDisposable
 
@@ -83,8 +83,12 @@ Friend Class MessageBoxes
             Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
             Shown.Add(CStr(box.GetType().GetField("msgbox_text", flags).GetValue(box)))
             Dim buttons As Button() = CType(box.GetType().GetField("buttons", flags).GetValue(box), Button())
-            Dim wanted As String = If(answers.Count > 0, answers.Dequeue(), Nothing)
-            buttons.First(Function(b) b IsNot Nothing AndAlso (wanted Is Nothing OrElse b.Text.Replace("&", "") = wanted)).PerformClick()
+            Dim named As Func(Of String, Button) = Function(text) buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = text)
+            If answers.Count > 0 AndAlso named(answers.Peek()) IsNot Nothing Then
+                named(answers.Dequeue()).PerformClick()
+            Else
+                buttons.First(Function(b) b IsNot Nothing).PerformClick()
+            End If
         Next
     End Sub
 
