@@ -1,6 +1,5 @@
 ' Stand-in for the Krypton navigator (ComponentFactory.Krypton.Navigator), which no registry
 ' serves: a TabControl whose pages are TabPages, with only the members the forms use.
-Imports ComponentFactory.Krypton.Toolkit
 
 Namespace ComponentFactory.Krypton.Navigator
 

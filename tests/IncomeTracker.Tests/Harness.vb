@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
-Imports Income_Tracker
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>Runs a test's body on a thread of its own, as the program's UI thread; the program's

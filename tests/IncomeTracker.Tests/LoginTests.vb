@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports Income_Tracker
-
 Public Class LoginTests
     Private Shared Sub Raise(ByVal control As Control, ByVal method As String, ByVal args As EventArgs)
         control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {args})

@@ -1,5 +1,3 @@
-Imports Income_Tracker
-
 ''' <summary>The main window's jobs, from a real login, against the test database.</summary>
 Public Class MainWindowTests
     Private Shared Function Entries(ByVal user As String) As List(Of Object())

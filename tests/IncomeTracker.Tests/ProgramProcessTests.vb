@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>The program started as a process, the way the README and its launcher start it.</summary>
 Public Class ProgramProcessTests
     <Fact>

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports Income_Tracker
-
 ''' <summary>login_Load -> checkforupdate against the update server stand-in.</summary>
 Public Class UpdateTests
     Private Shared Function LoadLogin() As login
