@@ -198,13 +198,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub LogoutShowsLoginAndClosesTheMainWindow()
+    Public Sub LogoutShowsLoginAndClosesTheOtherWindows()
         Dim user As String = NewUser()
         Ui.Run(Sub()
                    Using New MessageBoxes()
                        Dim main As Form1 = SignIn(user)
+                       main.btn_manageaccount.PerformClick()
+                       Dim account As accountmanager = Forms.accountmanager
                        main.btn_logout.PerformClick()
                        Assert.False(IsOpen(main))
+                       Assert.False(IsOpen(account))
                        Assert.True(Forms.login.Visible)
                    End Using
                End Sub)
