@@ -54,6 +54,15 @@ Friend Module Ui
         Assert.False(IsOpen(window), "login did not close")
         Return Forms.Form1
     End Function
+
+    ''' <summary>Logs the user in and runs the body with the main window, answering message boxes.</summary>
+    Public Sub WithMainWindow(ByVal user As String, ByVal body As Action(Of Form1, MessageBoxes), ParamArray answers As String())
+        Run(Sub()
+                Using boxes As New MessageBoxes(answers)
+                    body(SignIn(user), boxes)
+                End Using
+            End Sub)
+    End Sub
 End Module
 
 ''' <summary>Answers the message boxes the program shows while it lives, as ../shared/notes.md
