@@ -1,18 +1,13 @@
 ' Stand-in for the Krypton navigator (ComponentFactory.Krypton.Navigator), which no registry
 ' serves: a TabControl whose pages are TabPages, with only the members the forms use.
-
 Namespace ComponentFactory.Krypton.Navigator
 
     Public Enum CloseButtonAction
         None
-        RemovePage
-        HidePage
     End Enum
 
     Public Enum ButtonDisplay
         Hide
-        ShowDisabled
-        ShowEnabled
     End Enum
 
     ''' <summary>Two colours of a background; kept, nothing draws them.</summary>

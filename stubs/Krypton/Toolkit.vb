@@ -3,22 +3,14 @@
 Namespace ComponentFactory.Krypton.Toolkit
 
     Public Enum VisualOrientation
-        Top
-        Bottom
         Left
-        Right
     End Enum
 
     Public Enum ButtonOrientation
-        [Auto]
         FixedTop
-        FixedBottom
-        FixedLeft
-        FixedRight
     End Enum
 
     Public Enum LabelStyle
-        NormalControl
         TitlePanel
     End Enum
 
@@ -133,7 +125,6 @@ Namespace ComponentFactory.Krypton.Toolkit
 
         Public Sub New()
             Values = New ButtonValues(Me)
-            ImageAlign = ContentAlignment.MiddleLeft
         End Sub
 
         Public ReadOnly Property Values As ButtonValues
