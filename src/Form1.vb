@@ -184,23 +184,27 @@ Public Class Form1
                 Return
             Else
                 Dim connq2 As New MySqlConnection(ConnectionData.connsettings)
-                Dim strq2 As String = "DELETE FROM `" & My.Settings.Username.Replace("`", "``") & "` WHERE ID=@id"
-                Dim cmdq2 As New MySqlCommand()
-                cmdq2.Connection = connq2
-                cmdq2.CommandText = strq2
-                cmdq2.Parameters.AddWithValue("@id", ListView1.SelectedItems(0).Tag)
-                Dim daq2 As New MySqlDataAdapter()
-                daq2.SelectCommand = cmdq2
+                Try
+                    Dim strq2 As String = "DELETE FROM `" & My.Settings.Username.Replace("`", "``") & "` WHERE ID=@id"
+                    Dim cmdq2 As New MySqlCommand()
+                    cmdq2.Connection = connq2
+                    cmdq2.CommandText = strq2
+                    cmdq2.Parameters.AddWithValue("@id", ListView1.SelectedItems(0).Tag)
+                    Dim daq2 As New MySqlDataAdapter()
+                    daq2.SelectCommand = cmdq2
 
-                connq2.Open()
+                    connq2.Open()
 
-                Dim drq2 As MySqlDataReader = cmdq2.ExecuteReader()
-                ' The reload opens its own connection, so it does not conflict with the delete
-                ' reader that is still open on connq2.
-                populatelistview()
-                drq2.Close()
-
-                connq2.Close()
+                    Dim drq2 As MySqlDataReader = cmdq2.ExecuteReader()
+                    ' The reload opens its own connection, so it does not conflict with the delete
+                    ' reader that is still open on connq2.
+                    populatelistview()
+                    drq2.Close()
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                Finally
+                    connq2.Close()
+                End Try
             End If
         End If
     End Sub

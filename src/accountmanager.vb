@@ -118,11 +118,16 @@ Public Class accountmanager
             result2 = MessageBox.Show("Are you positive? This is irreversible!", "Are you sure?", MessageBoxButtons.YesNo)
 
             If result2 = DialogResult.Yes Then
-                Me.deleteaccountfromlogin()
-                Me.deleteaccounttable()
+                ' The table goes first, so a failure never leaves a table without its Users row.
+                Try
+                    Me.deleteaccounttable()
+                    Me.deleteaccountfromlogin()
 
-                MessageBox.Show("Income Tracker will now close!")
-                End
+                    MessageBox.Show("Income Tracker will now close!")
+                    End
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
             End If
         Else
         End If

@@ -51,12 +51,17 @@ Public Class editentry
         comm.Connection = conn
         Dim adap As New MySqlDataAdapter
         adap.SelectCommand = comm
-        conn.Open()
-        reader = comm.ExecuteReader
-        Me.Close()
-        Form1.populatelistview()
-        reader.Close()
-        conn.Close()
+        Try
+            conn.Open()
+            reader = comm.ExecuteReader
+            Me.Close()
+            Form1.populatelistview()
+            reader.Close()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
 

@@ -139,6 +139,18 @@ Friend Module Db
         End Using
     End Function
 
+    ''' <summary>Runs the body with the program's connection setting pointed at a port where no
+    ''' server listens, as when the database cannot be reached.</summary>
+    Public Sub Unreachable(ByVal body As Action)
+        Dim setting As String = ConnectionData.connsettings
+        ConnectionData.connsettings = "Server=127.0.0.1;Port=1;User ID=nobody;Password=none;Database=none"
+        Try
+            body()
+        Finally
+            ConnectionData.connsettings = setting
+        End Try
+    End Sub
+
     Public Function TableExists(ByVal name As String) As Boolean
         Return Rows("SELECT 1 FROM information_schema.tables WHERE table_schema = DATABASE() AND table_name = @0", name).Count = 1
     End Function

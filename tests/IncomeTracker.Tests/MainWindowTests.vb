@@ -80,9 +80,12 @@ Public Class MainWindowTests
             main.ListView1.Items(1).Selected = True
             main.btn_deleteselected.PerformClick()
             Assert.Equal(2, main.ListView1.Items.Count)
+            Unreachable(Sub() main.btn_deleteselected.PerformClick())
+            Assert.Contains("Unable to connect", boxes.Shown.Last())
+            Assert.Equal(2, main.ListView1.Items.Count)
             main.btn_deleteselected.PerformClick()
             Assert.Equal({"$10 0% $10 2024-01-01 keep"}, Texts(main.ListView1))
-        End Sub, "No", "Yes")
+        End Sub, "No", "Yes", "Yes")
         Assert.Equal("keep", Entries(user).Single()(3))
     End Sub
 
@@ -104,6 +107,10 @@ Public Class MainWindowTests
             edit.txt_rawincome.Text = "200"
             edit.txt_taxrate.Text = "15"
             Assert.Equal("$170", edit.txt_profit.Text)
+            edit.txt_reason.Text = New String("x"c, 300)
+            edit.KryptonButton1.PerformClick()
+            Assert.Contains("Data too long", boxes.Shown.Last())
+            Assert.True(IsOpen(edit))
             edit.txt_reason.Text = "new"
             edit.KryptonButton1.PerformClick()
             Assert.False(IsOpen(edit))
@@ -147,9 +154,12 @@ Public Class MainWindowTests
         Dim user As String = NewUser()
         WithMainWindow(user, Sub(main, boxes)
             main.btn_manageaccount.PerformClick()
+            Unreachable(Sub() Forms.accountmanager.btn_deleteaccount.PerformClick())
+            Assert.Contains("Unable to connect", boxes.Shown.Last())
+            Assert.Single(Rows("SELECT * FROM Users WHERE Username = @0", user))
             Forms.accountmanager.deleteaccountfromlogin()
             Forms.accountmanager.deleteaccounttable()
-        End Sub)
+        End Sub, "Yes", "Yes")
         Assert.Empty(Rows("SELECT * FROM Users WHERE Username = @0", user))
         Assert.False(TableExists(user))
     End Sub
