@@ -317,7 +317,6 @@ Public Class Form1
 
         Try
             Dim conn As New MySqlConnection(ConnectionData.connsettings)
-            conn.Open()
 
             'Calculations before SQL insert into database
             Dim taxrate As String
@@ -354,6 +353,7 @@ Public Class Form1
             cmd.Parameters.AddWithValue("@reason", txt_addreason.Text)
             Dim da As New MySqlDataAdapter()
             da.SelectCommand = cmd
+            conn.Open()
             Dim dr As MySqlDataReader = cmd.ExecuteReader()
             dr.Close()
             conn.Close()
@@ -366,7 +366,6 @@ Public Class Form1
     Private Sub btn_subtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_subtract.Click
         Try
             Dim conne As New MySqlConnection(ConnectionData.connsettings)
-            conne.Open()
             Dim Income As String
             If txt_subtractamount.Text.Contains(My.Settings.Currency) Then
                 Income = txt_subtractamount.Text.Replace(My.Settings.Currency, "")
@@ -386,6 +385,7 @@ Public Class Form1
             cmde.Parameters.AddWithValue("@reason", txt_subtractreason.Text.ToString())
             Dim dae As New MySqlDataAdapter()
             dae.SelectCommand = cmde
+            conne.Open()
             Dim dre As MySqlDataReader = cmde.ExecuteReader()
             dre.Close()
             conne.Close()

@@ -69,6 +69,7 @@ Public Class editentry
         refreshentries()
     End Sub
     Public Sub refreshentries()
+        Dim lastincome As String = income, lasttaxrate As String = taxrate
         Try
             ' Nothing is recalculated until both boxes hold text.
             If (txt_taxrate.Text = "") Then
@@ -91,7 +92,8 @@ Public Class editentry
                 Dim math2 As Double
                 Dim math As Double
                 ' Text converts to Double implicitly; non-numeric input throws and lands in the
-                ' Catch. Example: income 200, rate 15 gives 200 - 30 = 170.
+                ' Catch, which puts back the income and rate that go with the profit. Example:
+                ' income 200, rate 15 gives 200 - 30 = 170.
                 math2 = taxrate / 100
                 math = income * math2
                 txt_profit.Text = My.Settings.Currency & (income - math)
@@ -104,6 +106,8 @@ Public Class editentry
 
             End If
         Catch ex As Exception
+            income = lastincome
+            taxrate = lasttaxrate
             txt_profit.Text = My.Settings.Currency + "ERR."
         End Try
     End Sub

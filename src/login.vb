@@ -91,6 +91,7 @@ Public Class login
             If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath + "/version.txt") Then
                 My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + "/version.txt")
                 checkforupdate()
+                Return
             Else
                 My.Computer.Network.DownloadFile("http://downloads.example/IncomeTracker/version.txt", My.Application.Info.DirectoryPath + "/version.txt")
                 If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath + "/version.txt") Then
@@ -102,6 +103,7 @@ Public Class login
 
             streader = New System.IO.StreamReader(My.Application.Info.DirectoryPath + "/version.txt")
             ver = streader.ReadToEnd
+            streader.Close()
 
             If ver = lbl_version.Text Then
                 lbl_version.Text = lbl_version.Text

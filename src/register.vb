@@ -45,6 +45,8 @@ Public Class register
                 MyConn.Open()
 
                 MyReader = Mycmd.ExecuteReader
+                MyReader.Close()
+                MyConn.Close()
 
                 Me.Close()
 
@@ -86,6 +88,7 @@ Public Class register
             While MyReader.Read
                 If MyReader.HasRows Then
 
+                    MyConn.Close()
                     Return True
 
                 End If
