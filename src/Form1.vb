@@ -113,7 +113,7 @@ Public Class Form1
                 ListView1.Refresh()
                 ' The currency symbol and "%" are stripped before conversion, so values stored
                 ' with or without them both convert. For example, "$1000" becomes "1000".
-                If dr2(1).ToString.Contains(My.Settings.Currency) Then
+                If My.Settings.Currency <> "" AndAlso dr2(1).ToString.Contains(My.Settings.Currency) Then
                     Income = dr2(1).ToString.Replace(My.Settings.Currency, "")
                 Else
                     Income = dr2(1).ToString
@@ -123,7 +123,7 @@ Public Class Form1
                 Else
                     taxRate = dr2(2).ToString
                 End If
-                If dr2(3).ToString.Contains(My.Settings.Currency) Then
+                If My.Settings.Currency <> "" AndAlso dr2(3).ToString.Contains(My.Settings.Currency) Then
                     PureProfit = dr2(3).ToString.Replace(My.Settings.Currency, "")
                 Else
                     PureProfit = dr2(3).ToString
@@ -329,7 +329,7 @@ Public Class Form1
             Else
                 taxrate = txt_taxrate.Text
             End If
-            If txt_rawincome.Text.Contains(My.Settings.Currency) Then
+            If My.Settings.Currency <> "" AndAlso txt_rawincome.Text.Contains(My.Settings.Currency) Then
                 Income = txt_rawincome.Text.Replace(My.Settings.Currency, "")
             Else
                 Income = txt_rawincome.Text
@@ -367,7 +367,7 @@ Public Class Form1
         Try
             Dim conne As New MySqlConnection(ConnectionData.connsettings)
             Dim Income As String
-            If txt_subtractamount.Text.Contains(My.Settings.Currency) Then
+            If My.Settings.Currency <> "" AndAlso txt_subtractamount.Text.Contains(My.Settings.Currency) Then
                 Income = txt_subtractamount.Text.Replace(My.Settings.Currency, "")
             Else
                 Income = txt_subtractamount.Text

@@ -83,7 +83,7 @@ Public Class editentry
                     taxrate = txt_taxrate.Text
                 End If
 
-                If txt_rawincome.Text.Contains(My.Settings.Currency) Then
+                If My.Settings.Currency <> "" AndAlso txt_rawincome.Text.Contains(My.Settings.Currency) Then
                     income = txt_rawincome.Text.Replace(My.Settings.Currency, "")
                 Else
                     income = txt_rawincome.Text
@@ -98,7 +98,7 @@ Public Class editentry
                 math = income * math2
                 txt_profit.Text = My.Settings.Currency & (income - math)
 
-                If (txt_profit.Text.Contains(My.Settings.Currency)) Then
+                If My.Settings.Currency <> "" AndAlso txt_profit.Text.Contains(My.Settings.Currency) Then
                     profit = txt_profit.Text.Replace(My.Settings.Currency, "")
                 Else
                     profit = txt_profit.Text

@@ -41,6 +41,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub AUserWithoutACurrencySymbolAddsAndListsIncome()
+        Dim user As String = NewUser("")
+        WithMainWindow(user, Sub(main, boxes)
+            main.KryptonNavigator2.SelectedIndex = 0
+            main.txt_rawincome.Text = "1000"
+            main.txt_taxrate.Text = "20"
+            main.txt_addreason.Text = "salary"
+            main.btn_add.PerformClick()
+            Assert.Equal({"1000 200 800"}, Texts(main.ListView2))
+        End Sub)
+        Assert.Equal(New Object() {"1000", "20", "800", "salary"}, Entries(user).Single())
+    End Sub
+
+    <Fact>
     Public Sub AddIncomeRefusesAnEmptyRateIncomeOrReason()
         Dim user As String = NewUser()
         WithMainWindow(user, Sub(main, boxes)
