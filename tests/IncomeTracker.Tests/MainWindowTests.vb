@@ -28,30 +28,19 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub AddIncomeStoresProfitWithoutCurrencyOrPercentAndRefreshesTotals()
-        Dim user As String = NewUser()
-        WithMainWindow(user, Sub(main, boxes)
-            main.KryptonNavigator2.SelectedIndex = 0
-            main.txt_rawincome.Text = "$1000"
-            main.txt_taxrate.Text = "20%"
-            main.txt_addreason.Text = "salary"
-            main.btn_add.PerformClick()
-            Assert.Equal({"$1000 $200 $800"}, Texts(main.ListView2))
-        End Sub)
-        Assert.Equal(New Object() {"1000", "20", "800", "salary"}, Entries(user).Single())
-    End Sub
-
-    <Fact>
-    Public Sub AUserWithoutACurrencySymbolAddsAndListsIncome()
-        Dim user As String = NewUser("")
-        WithMainWindow(user, Sub(main, boxes)
-            main.KryptonNavigator2.SelectedIndex = 0
-            main.txt_rawincome.Text = "1000"
-            main.txt_taxrate.Text = "20"
-            main.txt_addreason.Text = "salary"
-            main.btn_add.PerformClick()
-            Assert.Equal({"1000 200 800"}, Texts(main.ListView2))
-        End Sub)
-        Assert.Equal(New Object() {"1000", "20", "800", "salary"}, Entries(user).Single())
+        ' A user may register with no currency symbol at all.
+        For Each currency As String In {"$", ""}
+            Dim user As String = NewUser(currency)
+            WithMainWindow(user, Sub(main, boxes)
+                main.KryptonNavigator2.SelectedIndex = 0
+                main.txt_rawincome.Text = currency & "1000"
+                main.txt_taxrate.Text = "20%"
+                main.txt_addreason.Text = "salary"
+                main.btn_add.PerformClick()
+                Assert.Equal({String.Format("{0}1000 {0}200 {0}800", currency)}, Texts(main.ListView2))
+            End Sub)
+            Assert.Equal(New Object() {"1000", "20", "800", "salary"}, Entries(user).Single())
+        Next
     End Sub
 
     <Fact>
