@@ -89,14 +89,14 @@ Public Class editentry
                     income = txt_rawincome.Text
                 End If
 
-                Dim math2 As Double
-                Dim math As Double
+                Dim Realpercent As Double
+                Dim MoneyLost As Double
                 ' Text converts to Double implicitly; non-numeric input throws and lands in the
                 ' Catch, which puts back the income and rate that go with the profit. Example:
                 ' income 200, rate 15 gives 200 - 30 = 170.
-                math2 = taxrate / 100
-                math = income * math2
-                txt_profit.Text = My.Settings.Currency & (income - math)
+                Realpercent = taxrate / 100
+                MoneyLost = income * Realpercent
+                txt_profit.Text = My.Settings.Currency & (income - MoneyLost)
 
                 If My.Settings.Currency <> "" AndAlso txt_profit.Text.Contains(My.Settings.Currency) Then
                     profit = txt_profit.Text.Replace(My.Settings.Currency, "")
