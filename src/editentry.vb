@@ -37,7 +37,7 @@ Public Class editentry
         Dim query As String
         ' The table is named after the user; doubling backticks keeps the name one quoted
         ' identifier.
-        query = ("UPDATE `" + (My.Settings.Username & "").Replace("`", "``") + "` SET Income=@income, TaxRate=@taxrate, Profit=@profit, Date=@date, Reason=@reason WHERE ID=@id")
+        query = "UPDATE `" + My.Settings.Username.Replace("`", "``") + "` SET Income=@income, TaxRate=@taxrate, Profit=@profit, Date=@date, Reason=@reason WHERE ID=@id"
         Dim comm As New MySqlCommand()
         comm.CommandText = query
         ' Income, tax rate and profit come from the fields refreshentries strips, not from the
