@@ -25,7 +25,7 @@ Public Class login
             da.SelectCommand = cmd
             conn.Open()
             dr = cmd.ExecuteReader
-            If dr.HasRows = 0 Then
+            If Not dr.HasRows Then
                 MsgBox("Incorrect username or password!")
             End If
             While dr.Read
