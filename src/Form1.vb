@@ -95,7 +95,7 @@ Public Class Form1
             Dim PureProfit As String
 
             Dim Incomes As New ListBox
-            Dim taxrates As New ListBox
+            Dim taxes As New ListBox
             Dim profits As New ListBox
             Dim item As ListViewItem
             While dr2.Read()
@@ -133,35 +133,35 @@ Public Class Form1
                 ' 200. Deduction rows store 0 for both values, so they add 0 here.
                 Dim Realpercent As Double = CDbl(taxRate) / 100
                 Dim MoneyLost As Double = CDbl(Income) * Realpercent
-                taxrates.Items.Add(MoneyLost.ToString())
+                taxes.Items.Add(MoneyLost.ToString())
                 profits.Items.Add(PureProfit)
             End While
 
             ' The ListBox item collections hold the strings, and each one is converted to Double
             ' by the loop variable. An empty table leaves all three sums at 0.
-            Dim nSum As Double = 0
+            Dim TotalIncome As Double = 0
             Dim element1 As Double
             For Each element1 In Incomes.Items
-                nSum += element1
+                TotalIncome += element1
             Next
-            Dim Sum2 As Double = 0
+            Dim TotalTax As Double = 0
             Dim element2 As Double
-            For Each element2 In taxrates.Items
-                Sum2 += element2
+            For Each element2 In taxes.Items
+                TotalTax += element2
             Next
-            Dim Sum3 As Double = 0
+            Dim TotalProfit As Double = 0
             Dim element3 As Double
             For Each element3 In profits.Items
-                Sum3 += element3
+                TotalProfit += element3
             Next
             ' ListView2 holds a single summary row whose columns line up with the first three
             ' columns of ListView1.
             ListView2.Items.Clear()
             ListView2.BeginUpdate()
-            Dim itema As ListViewItem
-            itema = ListView2.Items.Add(My.Settings.Currency & nSum.ToString())
-            itema.SubItems.Add(My.Settings.Currency & Sum2.ToString())
-            itema.SubItems.Add(My.Settings.Currency & Sum3.ToString())
+            Dim totals As ListViewItem
+            totals = ListView2.Items.Add(My.Settings.Currency & TotalIncome.ToString())
+            totals.SubItems.Add(My.Settings.Currency & TotalTax.ToString())
+            totals.SubItems.Add(My.Settings.Currency & TotalProfit.ToString())
             ListView2.EndUpdate()
             ListView2.Refresh()
 
